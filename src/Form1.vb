@@ -16,8 +16,9 @@ Public Class Form1
 
         Dim Livro = xmldoc.<livraria>.<livro>
 
+        lstDados.Items.Clear()
+
         For Each item In Livro
-            ' The list is not cleared here, so each click appends the five titles again.
             lstDados.Items.Add(item.@nome.ToString)
         Next
 
