@@ -86,12 +86,6 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SalvarXml_WithoutTheFolder_ReportsAndWritesNothing()
-        Assert.True(ClickShowsMessage("btnSalvar"))
-        Assert.False(File.Exists("c:/dados/livraria.xml"))
-    End Sub
-
-    <Fact>
     Public Sub AlterarDocumento_SetsTheAutorOfTheNamedBookOnly()
         Directory.CreateDirectory("c:/dados")
         ClickShowsMessage("btnSalvar")
@@ -102,9 +96,12 @@ Public Class Form1Tests
         Assert.Equal({"Franceso Balena", "John Connel", "Paulo Andrade"}, autores)
     End Sub
 
-    <Fact>
-    Public Sub AlterarDocumento_WithoutTheFile_Reports()
-        Assert.True(ClickShowsMessage("btnAlterar"))
+    ' Without c:\dados, Salvar XML cannot write and Alterar Documento XML finds no file: both report it.
+    <Theory>
+    <InlineData("btnSalvar")>
+    <InlineData("btnAlterar")>
+    Public Sub WithoutTheFolder_ReportsAndWritesNothing(button As String)
+        Assert.True(ClickShowsMessage(button))
         Assert.False(File.Exists("c:/dados/livraria.xml"))
     End Sub
 
