@@ -19,7 +19,7 @@ Public Class Form1
         lstDados.Items.Clear()
 
         For Each item In Livro
-            lstDados.Items.Add(item.@nome.ToString)
+            lstDados.Items.Add(item.@nome)
         Next
 
     End Sub
@@ -36,7 +36,7 @@ Public Class Form1
                      </livraria>
 
         Dim livros = From livro In xmldoc.<livraria>.<livro>
-                     Where livro.@nome.ToString.Contains(txtBusca.Text)
+                     Where livro.@nome.Contains(txtBusca.Text)
                      Select nome = livro.@nome, autor = livro.@autor
 
         lstDados.Items.Clear()
